@@ -40,9 +40,9 @@ Partial Public Class FrmImmunization
     Friend WithEvents DateTimePicker36 As System.Windows.Forms.DateTimePicker
     Friend WithEvents TextBox71 As System.Windows.Forms.TextBox
 
-    Dim myconn As pconn
+    Dim myconn As New pconn
 
-    Private Sub FrmImmunization_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmImmunization_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The division yields a Double that is rounded when assigned, with halves going to the
         ' even number. A parent height of 600 and a form height of 401 give 99.5, so Top becomes
         ' 100.
